@@ -61,4 +61,14 @@ Namespace My
             End Set
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.Email.My.MySettings
+            Get
+                Return Global.Email.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
