@@ -40,7 +40,7 @@ Public Class FrmEmail
             Dim listeDestinataire() As String = Me.txtListeTo.Text.Split(";"c)
 
             monClient.Port = "25"
-            monClient.EnableSsl = False
+            monClient.EnableSsl = True
 
             Select Case cbSMS.SelectedIndex
                 Case Is = 0
@@ -53,8 +53,8 @@ Public Class FrmEmail
                     monClient.Host = "smtp.fido.ca"
                     fournisseurSMS = "@fido.ca"
                 Case Is = 3
-                    ' Compte Gmail, Live, Hotmail, doivent utiliser un port ssl.
-                    monClient.Port = "465"
+                    ' Compte Gmail, Live, Hotmail, doivent utiliser le port 587.
+                    monClient.Port = "587"
                     monClient.EnableSsl = True
                     monClient.Host = "smtp.gmail.com"
                     fournisseurSMS = "@msg.telus.com"
@@ -62,7 +62,7 @@ Public Class FrmEmail
                     monClient.Host = "smtp.koodomobile.com"
                     fournisseurSMS = "@msg.koodomobile.com"
                 Case Is = 5
-                    monClient.Port = "465"
+                    monClient.Port = "587"
                     monClient.EnableSsl = True
                     monClient.Host = "smtp.live.com"
                     fournisseurSMS = "@msg.telus.com"

@@ -36,7 +36,7 @@ Module Aide
     ' Les messages arrivés au serveur SMTP stand-in depuis le dernier appel, qui les retire.
     Function Recus() As List(Of String)
         Dim fichiers = Directory.GetFiles(Path.Combine(Environment.GetEnvironmentVariable("BOITE_COURRIEL"), "new"))
-        Dim messages = fichiers.Select(Function(f) File.ReadAllText(f)).ToList()
+        Dim messages = fichiers.Select(Function(f) File.ReadAllText(f).Replace(vbCrLf, vbLf)).ToList()
         For Each f In fichiers
             File.Delete(f)
         Next

@@ -32,9 +32,15 @@ Public Class EnvoiTests
         Assert.Equal("Envoi de:  5145551234@txt.bell.ca Bonjour", Entete(messages("5145551234@txt.bell.ca"), "Subject"))
         For Each message In messages.Values
             Assert.Equal("moi@exemple.ca", Entete(message, "From"))
+            Assert.Equal("by localhost with ESMTPS", Entete(message, "Received"))
             Assert.Equal("base64", Entete(message, "Content-Transfer-Encoding"))
             Assert.Equal(corps, Encoding.UTF8.GetString(Convert.FromBase64String(message.Substring(message.IndexOf(vbLf & vbLf)))))
         Next
+        ' GMAIL : port 587 avec STARTTLS.
+        Using fenetre = Preparer("moi@exemple.ca", 3, "ami@exemple.ca")
+            Assert.Equal({"Envoi réussi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
+        End Using
+        Assert.Equal("by localhost with ESMTPS", Entete(Recus().Single(), "Received"))
     End Sub
 
     <Fact>
@@ -59,7 +65,7 @@ Public Class EnvoiTests
         Using fenetre = Preparer("moi@exemple.ca", 0, "")
             Assert.Contains("'addresses'", Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")).Single())
         End Using
-        Using fenetre = Preparer("moi@exemple.ca", 3, "ami@exemple.ca")
+        Using fenetre = Preparer("moi@exemple.ca", -1, "ami@exemple.ca")
             Assert.Equal({"Échec de l'envoi, vérifiez le serveur d'envoi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
         End Using
         Assert.Empty(Recus())
