@@ -103,6 +103,8 @@ Public Class FrmEmail
                 Try
                     monClient.Send(monMessage)
                 Catch ex As Exception
+                    monMessage.To.Clear()
+                    monMessage.ReplyToList.Clear()
                     MessageBox.Show("Échec de l'envoi, vérifiez le serveur d'envoi.", "Attention!", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return
                 End Try

@@ -58,16 +58,23 @@ Public Class EnvoiTests
     End Sub
 
     <Fact>
-    Public Sub Erreurs_d_envoi_montrees_sans_rien_envoyer()
+    Public Sub Erreurs_d_envoi_montrees_sans_rien_envoyer_et_oubliees_au_renvoi()
         Using fenetre = Preparer("pas une adresse", 0, "ami@exemple.ca")
             Assert.Equal({"L'adresse de l'expéditeur est invalide."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
         End Using
         Using fenetre = Preparer("moi@exemple.ca", 0, "")
             Assert.Contains("'addresses'", Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")).Single())
         End Using
-        Using fenetre = Preparer("moi@exemple.ca", -1, "ami@exemple.ca")
+        Using fenetre = Preparer("moi@exemple.ca", -1, "ancien@exemple.ca")
             Assert.Equal({"Échec de l'envoi, vérifiez le serveur d'envoi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
+            Assert.Empty(Recus())
+            ' Après l'échec, le renvoi ne va qu'au destinataire de maintenant.
+            CType(fenetre.Controls("cbSMS"), ComboBox).SelectedIndex = 0
+            fenetre.Controls("txtListeTo").Text = "nouveau@exemple.ca"
+            Assert.Equal({"Envoi réussi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
         End Using
-        Assert.Empty(Recus())
+        Dim recu = Recus().Single()
+        Assert.Equal("nouveau@exemple.ca", Entete(recu, "X-RcptTo"))
+        Assert.Equal("nouveau@exemple.ca", Entete(recu, "Reply-To"))
     End Sub
 End Class
