@@ -94,6 +94,11 @@ Public Class FrmEmail
 
             monMessage.BodyEncoding = System.Text.Encoding.UTF8
             monMessage.Body = Me.txtCorps.Text
+            monMessage.CC.Clear()
+            For Each adresse As String In Me.txtListCc.Text.Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
+                If IsNumeric(adresse) Then adresse = adresse & fournisseurSMS
+                monMessage.CC.Add(adresse)
+            Next
 
             For Each adresse As String In listeDestinataire
                 If IsNumeric(adresse) Then adresse = adresse & fournisseurSMS
@@ -110,6 +115,7 @@ Public Class FrmEmail
                 End Try
                 monMessage.To.Clear()
                 monMessage.ReplyToList.Clear()
+                monMessage.CC.Clear()
                 MessageBox.Show("Envoi réussi.", "Information!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Next
         Catch ex As Exception

@@ -24,10 +24,15 @@ Public Class EnvoiTests
         Using fenetre = Preparer("moi@exemple.ca", 0, "ami@exemple.ca;5145551234;")
             fenetre.Controls("txtObjet").Text = "Bonjour"
             fenetre.Controls("txtCorps").Text = corps
+            fenetre.Controls("txtListCc").Text = "copie@exemple.ca;"
             Assert.Equal({"Envoi réussi.", "Envoi réussi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
         End Using
         Dim messages = Recus().ToDictionary(Function(m) Entete(m, "To"))
         Assert.Equal({"5145551234@txt.bell.ca", "ami@exemple.ca"}, messages.Keys.OrderBy(Function(a) a))
+        ' La copie part une fois, avec le premier message.
+        Assert.Equal("copie@exemple.ca", Entete(messages("ami@exemple.ca"), "Cc"))
+        Assert.Equal("ami@exemple.ca, copie@exemple.ca", Entete(messages("ami@exemple.ca"), "X-RcptTo"))
+        Assert.Equal("5145551234@txt.bell.ca", Entete(messages("5145551234@txt.bell.ca"), "X-RcptTo"))
         Assert.Equal("Envoi de:  ami@exemple.caBonjour", Entete(messages("ami@exemple.ca"), "Subject"))
         Assert.Equal("Envoi de:  5145551234@txt.bell.ca Bonjour", Entete(messages("5145551234@txt.bell.ca"), "Subject"))
         For Each message In messages.Values
