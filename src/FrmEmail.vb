@@ -106,6 +106,9 @@ Public Class FrmEmail
                 monMessage.ReplyToList.Add(adresse)
                 monMessage.Subject = "Envoi de:  " & adresse & Me.txtObjet.Text
                 Try
+                    For Each objet As Attachment In monMessage.Attachments
+                        objet.ContentStream.Position = 0
+                    Next
                     monClient.Send(monMessage)
                 Catch ex As Exception
                     monMessage.To.Clear()

@@ -52,14 +52,16 @@ Public Class EnvoiTests
     Public Sub Joindre_ajoute_le_fichier_choisi_au_message()
         Dim fichier = Path.Combine(Path.GetTempPath(), "piece.txt")
         File.WriteAllText(fichier, "contenu joint")
-        Using fenetre = Preparer("moi@exemple.ca", 0, "ami@exemple.ca")
+        Using fenetre = Preparer("moi@exemple.ca", 0, "ami@exemple.ca;autre@exemple.ca")
             Repondre(Sub() Cliquer(fenetre, "btnJoindre"), fichier)
             Assert.Equal("piece.txt;", fenetre.Controls("txtPiècesJointes").Text)
-            Assert.Equal({"Envoi réussi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
+            Assert.Equal({"Envoi réussi.", "Envoi réussi."}, Repondre(Sub() Cliquer(fenetre, "btnEnvoyer")))
         End Using
-        Dim message = Recus().Single()
-        Assert.Contains("content-disposition: attachment; filename=piece.txt", message)
-        Assert.Contains(Convert.ToBase64String(File.ReadAllBytes(fichier)), message)
+        ' Chaque destinataire reçoit le fichier entier.
+        For Each message In Recus()
+            Assert.Contains("content-disposition: attachment; filename=piece.txt", message)
+            Assert.Contains(Convert.ToBase64String(File.ReadAllBytes(fichier)), message)
+        Next
     End Sub
 
     <Fact>
