@@ -104,7 +104,7 @@ Public Class FrmEmail
                 If IsNumeric(adresse) Then adresse = adresse & fournisseurSMS
                 monMessage.To.Add(adresse)
                 monMessage.ReplyToList.Add(adresse)
-                monMessage.Subject = "Envoi de:  " & adresse & Me.txtObjet.Text
+                monMessage.Subject = "Envoi de:  " & Me.txtFrom.Text & " " & Me.txtObjet.Text
                 Try
                     For Each objet As Attachment In monMessage.Attachments
                         objet.ContentStream.Position = 0

@@ -33,10 +33,9 @@ Public Class EnvoiTests
         Assert.Equal("copie@exemple.ca", Entete(messages("ami@exemple.ca"), "Cc"))
         Assert.Equal("ami@exemple.ca, copie@exemple.ca", Entete(messages("ami@exemple.ca"), "X-RcptTo"))
         Assert.Equal("5145551234@txt.bell.ca", Entete(messages("5145551234@txt.bell.ca"), "X-RcptTo"))
-        Assert.Equal("Envoi de:  ami@exemple.caBonjour", Entete(messages("ami@exemple.ca"), "Subject"))
-        Assert.Equal("Envoi de:  5145551234@txt.bell.ca Bonjour", Entete(messages("5145551234@txt.bell.ca"), "Subject"))
         For Each message In messages.Values
             Assert.Equal("moi@exemple.ca", Entete(message, "From"))
+            Assert.Equal("Envoi de:  moi@exemple.ca Bonjour", Entete(message, "Subject"))
             Assert.Equal("by localhost with ESMTPS", Entete(message, "Received"))
             Assert.Equal("base64", Entete(message, "Content-Transfer-Encoding"))
             Assert.Equal(corps, Encoding.UTF8.GetString(Convert.FromBase64String(message.Substring(message.IndexOf(vbLf & vbLf)))))
