@@ -173,6 +173,10 @@ Public Class FrmEmail
         Me.Close()
     End Sub
 
+    Private Sub FrmEmail_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        monMessage.Dispose()
+    End Sub
+
     Private Sub cbxCc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbxCc.SelectedIndexChanged
         If cbxCc.Text IsNot String.Empty Then txtListCc.Text &= cbxCc.Text & ";"
     End Sub
