@@ -15,7 +15,7 @@ Public Class EnvoiTests
     End Function
 
     Private Shared Function Entete(message As String, nom As String) As String
-        Return message.Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith(nom & ": ")).Substring(nom.Length + 2).TrimEnd(vbCr)
+        Return message.Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith(nom & ": ")).Substring(nom.Length + 2)
     End Function
 
     <Fact>
