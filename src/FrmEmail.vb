@@ -159,7 +159,7 @@ Public Class FrmEmail
         cbxTo.DroppedDown = True
     End Sub
 
-    Private Sub btnAllega_Click(sender As Object, e As EventArgs) Handles btnJoindre.Click
+    Private Sub btnJoindre_Click(sender As Object, e As EventArgs) Handles btnJoindre.Click
         If ofd.ShowDialog = DialogResult.OK Then
             For Each fichierJoint As String In ofd.FileNames
                 txtPiècesJointes.Text &= New FileInfo(fichierJoint).Name & ";"
@@ -169,7 +169,7 @@ Public Class FrmEmail
         End If
     End Sub
 
-    Private Sub btnEsci_Click(sender As Object, e As EventArgs) Handles btnQuitter.Click
+    Private Sub btnQuitter_Click(sender As Object, e As EventArgs) Handles btnQuitter.Click
         Me.Close()
     End Sub
 
@@ -185,7 +185,7 @@ Public Class FrmEmail
         If cbxTo.Text IsNot String.Empty Then txtListeTo.Text &= cbxTo.Text & ";"
     End Sub
 
-    Private Sub txtFrom_TextChanged(sender As Object, e As EventArgs) Handles txtFrom.Leave
+    Private Sub txtFrom_Leave(sender As Object, e As EventArgs) Handles txtFrom.Leave
         If My.MySettings.Default.expeditor.Count = 0 Then My.MySettings.Default.expeditor.Add(txtFrom.Text)
         My.MySettings.Default.expeditor(0) = txtFrom.Text
         My.MySettings.Default.Save()
