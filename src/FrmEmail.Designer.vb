@@ -30,10 +30,10 @@ Partial Class FrmEmail
         Me.btnCc = New System.Windows.Forms.Button()
         Me.btnTo = New System.Windows.Forms.Button()
         Me.txtObjet = New System.Windows.Forms.TextBox()
-        Me.lblOggetto = New System.Windows.Forms.Label()
+        Me.lblObjet = New System.Windows.Forms.Label()
         Me.txtPassword = New System.Windows.Forms.TextBox()
         Me.lblPassword = New System.Windows.Forms.Label()
-        Me.lblServerPosta = New System.Windows.Forms.Label()
+        Me.lblServeur = New System.Windows.Forms.Label()
         Me.btnEnvoyer = New System.Windows.Forms.Button()
         Me.cbxTo = New System.Windows.Forms.ComboBox()
         Me.cbxCc = New System.Windows.Forms.ComboBox()
@@ -45,7 +45,7 @@ Partial Class FrmEmail
         Me.btnSupprimeContacts = New System.Windows.Forms.Button()
         Me.ofd = New System.Windows.Forms.OpenFileDialog()
         Me.cbSMS = New System.Windows.Forms.ComboBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnAPropos = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'txtFrom
@@ -130,16 +130,16 @@ Partial Class FrmEmail
         Me.txtObjet.Size = New System.Drawing.Size(696, 54)
         Me.txtObjet.TabIndex = 12
         '
-        'lblOggetto
+        'lblObjet
         '
-        Me.lblOggetto.AutoSize = True
-        Me.lblOggetto.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblOggetto.Location = New System.Drawing.Point(92, 282)
-        Me.lblOggetto.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.lblOggetto.Name = "lblOggetto"
-        Me.lblOggetto.Size = New System.Drawing.Size(55, 24)
-        Me.lblOggetto.TabIndex = 9
-        Me.lblOggetto.Text = "Objet"
+        Me.lblObjet.AutoSize = True
+        Me.lblObjet.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblObjet.Location = New System.Drawing.Point(92, 282)
+        Me.lblObjet.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblObjet.Name = "lblObjet"
+        Me.lblObjet.Size = New System.Drawing.Size(55, 24)
+        Me.lblObjet.TabIndex = 9
+        Me.lblObjet.Text = "Objet"
         '
         'txtPassword
         '
@@ -164,16 +164,16 @@ Partial Class FrmEmail
         Me.lblPassword.TabIndex = 11
         Me.lblPassword.Text = "Mot de passe:"
         '
-        'lblServerPosta
+        'lblServeur
         '
-        Me.lblServerPosta.AutoSize = True
-        Me.lblServerPosta.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblServerPosta.Location = New System.Drawing.Point(625, 12)
-        Me.lblServerPosta.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.lblServerPosta.Name = "lblServerPosta"
-        Me.lblServerPosta.Size = New System.Drawing.Size(46, 16)
-        Me.lblServerPosta.TabIndex = 12
-        Me.lblServerPosta.Text = "SMTP"
+        Me.lblServeur.AutoSize = True
+        Me.lblServeur.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblServeur.Location = New System.Drawing.Point(625, 12)
+        Me.lblServeur.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblServeur.Name = "lblServeur"
+        Me.lblServeur.Size = New System.Drawing.Size(46, 16)
+        Me.lblServeur.TabIndex = 12
+        Me.lblServeur.Text = "SMTP"
         '
         'btnEnvoyer
         '
@@ -296,14 +296,14 @@ Partial Class FrmEmail
         Me.cbSMS.TabIndex = 296
         Me.cbSMS.TabStop = False
         '
-        'Button1
+        'btnAPropos
         '
-        Me.Button1.Location = New System.Drawing.Point(620, 160)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(232, 54)
-        Me.Button1.TabIndex = 297
-        Me.Button1.Text = "À propos"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnAPropos.Location = New System.Drawing.Point(620, 160)
+        Me.btnAPropos.Name = "btnAPropos"
+        Me.btnAPropos.Size = New System.Drawing.Size(232, 54)
+        Me.btnAPropos.TabIndex = 297
+        Me.btnAPropos.Text = "À propos"
+        Me.btnAPropos.UseVisualStyleBackColor = True
         '
         'FrmEmail
         '
@@ -311,7 +311,7 @@ Partial Class FrmEmail
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Silver
         Me.ClientSize = New System.Drawing.Size(864, 524)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnAPropos)
         Me.Controls.Add(Me.cbSMS)
         Me.Controls.Add(Me.btnSupprimeContacts)
         Me.Controls.Add(Me.btnAjouteContact)
@@ -322,10 +322,10 @@ Partial Class FrmEmail
         Me.Controls.Add(Me.cbxCc)
         Me.Controls.Add(Me.cbxTo)
         Me.Controls.Add(Me.btnEnvoyer)
-        Me.Controls.Add(Me.lblServerPosta)
+        Me.Controls.Add(Me.lblServeur)
         Me.Controls.Add(Me.lblPassword)
         Me.Controls.Add(Me.txtPassword)
-        Me.Controls.Add(Me.lblOggetto)
+        Me.Controls.Add(Me.lblObjet)
         Me.Controls.Add(Me.txtObjet)
         Me.Controls.Add(Me.btnTo)
         Me.Controls.Add(Me.btnCc)
@@ -351,10 +351,10 @@ Partial Class FrmEmail
     Friend WithEvents btnCc As System.Windows.Forms.Button
     Friend WithEvents btnTo As System.Windows.Forms.Button
     Friend WithEvents txtObjet As System.Windows.Forms.TextBox
-    Friend WithEvents lblOggetto As System.Windows.Forms.Label
+    Friend WithEvents lblObjet As System.Windows.Forms.Label
     Friend WithEvents txtPassword As System.Windows.Forms.TextBox
     Friend WithEvents lblPassword As System.Windows.Forms.Label
-    Friend WithEvents lblServerPosta As System.Windows.Forms.Label
+    Friend WithEvents lblServeur As System.Windows.Forms.Label
     Friend WithEvents btnEnvoyer As System.Windows.Forms.Button
     Friend WithEvents cbxTo As System.Windows.Forms.ComboBox
     Friend WithEvents cbxCc As System.Windows.Forms.ComboBox
@@ -366,6 +366,6 @@ Partial Class FrmEmail
     Friend WithEvents btnSupprimeContacts As System.Windows.Forms.Button
     Friend WithEvents ofd As System.Windows.Forms.OpenFileDialog
     Friend WithEvents cbSMS As System.Windows.Forms.ComboBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnAPropos As System.Windows.Forms.Button
 
 End Class

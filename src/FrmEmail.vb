@@ -198,7 +198,7 @@ Public Class FrmEmail
         My.MySettings.Default.Save()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnAPropos_Click(sender As Object, e As EventArgs) Handles btnAPropos.Click
         AboutBox1.Show()
     End Sub
 End Class

@@ -26,7 +26,7 @@ Public Class FrmEmailTests
     Public Sub APropos_montre_le_nom_et_la_version()
         Using fenetre As New FrmEmail
             fenetre.Show()
-            Cliquer(fenetre, "Button1")
+            Cliquer(fenetre, "btnAPropos")
             Dim boite = Application.OpenForms.OfType(Of AboutBox1).Single()
             Assert.Equal("Email", boite.Controls("lblNomProduit").Text)
             Assert.Equal("Version " & GetType(FrmEmail).Assembly.GetName().Version.ToString, boite.Controls("lblVersion").Text)
