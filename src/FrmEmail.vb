@@ -106,8 +106,8 @@ Public Class FrmEmail
                 monMessage.ReplyToList.Add(adresse)
                 monMessage.Subject = "Envoi de:  " & Me.txtFrom.Text & " " & Me.txtObjet.Text
                 Try
-                    For Each objet As Attachment In monMessage.Attachments
-                        objet.ContentStream.Position = 0
+                    For Each pieceJointe As Attachment In monMessage.Attachments
+                        pieceJointe.ContentStream.Position = 0
                     Next
                     monClient.Send(monMessage)
                 Catch ex As Exception
@@ -163,8 +163,7 @@ Public Class FrmEmail
         If ofd.ShowDialog = DialogResult.OK Then
             For Each fichierJoint As String In ofd.FileNames
                 txtPiècesJointes.Text &= New FileInfo(fichierJoint).Name & ";"
-                Dim objet As New Attachment(fichierJoint)
-                monMessage.Attachments.Add(objet)
+                monMessage.Attachments.Add(New Attachment(fichierJoint))
             Next
         End If
     End Sub
