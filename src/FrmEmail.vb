@@ -11,8 +11,8 @@ Public Class FrmEmail
         Dim acc As String = Nothing
 
         If My.MySettings.Default.expeditor IsNot Nothing Then
-            If My.MySettings.Default.expeditor.Count > 0 Then acc = My.MySettings.Default.expeditor(0).ToString
-            If My.MySettings.Default.expeditor.Count > 1 Then cbSMS.Text = My.MySettings.Default.expeditor(1).ToString
+            If My.MySettings.Default.expeditor.Count > 0 Then acc = My.MySettings.Default.expeditor(0)
+            If My.MySettings.Default.expeditor.Count > 1 Then cbSMS.Text = My.MySettings.Default.expeditor(1)
         Else
             My.MySettings.Default.expeditor = New System.Collections.Specialized.StringCollection
         End If
@@ -39,7 +39,7 @@ Public Class FrmEmail
 
             Dim listeDestinataire() As String = Me.txtListeTo.Text.Split(";"c)
 
-            monClient.Port = "25"
+            monClient.Port = 25
             monClient.EnableSsl = True
 
             Select Case cbSMS.SelectedIndex
@@ -54,7 +54,7 @@ Public Class FrmEmail
                     fournisseurSMS = "@fido.ca"
                 Case Is = 3
                     ' Compte Gmail, Live, Hotmail, doivent utiliser le port 587.
-                    monClient.Port = "587"
+                    monClient.Port = 587
                     monClient.EnableSsl = True
                     monClient.Host = "smtp.gmail.com"
                     fournisseurSMS = "@msg.telus.com"
@@ -62,7 +62,7 @@ Public Class FrmEmail
                     monClient.Host = "smtp.koodomobile.com"
                     fournisseurSMS = "@msg.koodomobile.com"
                 Case Is = 5
-                    monClient.Port = "587"
+                    monClient.Port = 587
                     monClient.EnableSsl = True
                     monClient.Host = "smtp.live.com"
                     fournisseurSMS = "@msg.telus.com"
@@ -128,13 +128,13 @@ Public Class FrmEmail
 
     Private Sub btnAjouteContact_Click(sender As Object, e As EventArgs) Handles btnAjouteContact.Click
         If txtListCc.Text <> "" Then
-            If MessageBox.Show("Ajouter le contact " & txtListCc.Text, Application.ProductName.ToString, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("Ajouter le contact " & txtListCc.Text, Application.ProductName, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 My.MySettings.Default.address.Add(txtListCc.Text)
                 My.MySettings.Default.Save()
             End If
         End If
         If txtListeTo.Text <> "" Then
-            If MessageBox.Show("Ajouter le contact " & txtListeTo.Text, Application.ProductName.ToString, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("Ajouter le contact " & txtListeTo.Text, Application.ProductName, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 My.MySettings.Default.address.Add(txtListeTo.Text)
                 My.MySettings.Default.Save()
             End If
@@ -142,7 +142,7 @@ Public Class FrmEmail
     End Sub
 
     Private Sub btnSupprimeContacts_Click(sender As Object, e As EventArgs) Handles btnSupprimeContacts.Click
-        If MessageBox.Show("Vous voulez supprimer tous les contacts?", Application.ProductName.ToString, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+        If MessageBox.Show("Vous voulez supprimer tous les contacts?", Application.ProductName, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
             My.MySettings.Default.address.Clear()
             My.MySettings.Default.Save()
             cbxCc.Items.Clear()
