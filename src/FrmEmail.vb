@@ -20,12 +20,10 @@ Public Class FrmEmail
         txtFrom.Text = acc
 
         If My.MySettings.Default.address IsNot Nothing Then
-            Dim enuAddress = My.MySettings.Default.address.GetEnumerator
-            While enuAddress.MoveNext
-                Dim textAddress As String = enuAddress.Current
+            For Each textAddress As String In My.MySettings.Default.address
                 cbxTo.Items.Add(textAddress)
                 cbxCc.Items.Add(textAddress)
-            End While
+            Next
         Else
             My.MySettings.Default.address = New System.Collections.Specialized.StringCollection
             My.MySettings.Default.Save()
